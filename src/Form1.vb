@@ -31,7 +31,7 @@ Public Class Form1
     '@COM 要初始化的COM号
     '@Baudrate 串口波特率
     '@hWnd 要初始化的窗口或解释服务句柄 初始化后可能会发生改变
-    Public Declare Function QscInit Lib "QQSCaller.dll" (ByRef COM As String, ByVal Baudrate As UInt32, ByRef Hwnd As Int32) As RET_CODE
+    Public Declare Function QscInit Lib "QQSCaller.dll" (<MarshalAs(UnmanagedType.LPStr)> ByVal COM As String, ByVal Baudrate As UInt32, ByRef Hwnd As Int32) As RET_CODE
 
     '销毁窗口服务
     '@hWnd 要销毁的窗口或服务句柄
@@ -70,14 +70,14 @@ Public Class Form1
     '@WaitingNum 呼叫等待人数（Use使用）
     '@Star （Use使用）
     '@Reserved 保留
-    Public Declare Function QscRespond Lib "QQSCaller.dll" (ByVal Hwnd As Int32, ByVal ExecResult As Boolean, ByRef Ticket As String, _
+    Public Declare Function QscRespond Lib "QQSCaller.dll" (ByVal Hwnd As Int32, ByVal ExecResult As Boolean, <MarshalAs(UnmanagedType.LPStr)> ByVal Ticket As String, _
                                       ByVal WaitingNum As UInt16, ByVal Star As Byte, ByVal Reserved As UInt32) As RET_CODE
 
     'LCD上显示文字
     '@hWnd 窗口或服务句柄
     '@Address LCD的地址
     '@English 英文
-    Public Declare Function QscShowText Lib "QQSCaller.dll" (ByVal Hwnd As Int32, ByVal Address As UInt16, ByRef TextEN As String) As RET_CODE
+    Public Declare Function QscShowText Lib "QQSCaller.dll" (ByVal Hwnd As Int32, ByVal Address As UInt16, <MarshalAs(UnmanagedType.LPStr)> ByVal TextEN As String) As RET_CODE
 
     'LED上显示文字 使用系统字体 需要初始化配置文件
     '@hWnd 窗口或服务句柄
@@ -94,7 +94,7 @@ Public Class Form1
     '@ExitRepeat 退出的动画停留
     '@StayTime 停留时间
     '@Reserved 保留
-    Public Declare Function QscLedSendText Lib "QQSCaller.dll" (ByVal Hwnd As Int32, ByVal Address As UInt32, ByVal RegionNo As UInt32, ByRef Text As String, ByVal FontNo As UInt32, ByVal Color As UInt32, _
+    Public Declare Function QscLedSendText Lib "QQSCaller.dll" (ByVal Hwnd As Int32, ByVal Address As UInt32, ByVal RegionNo As UInt32, <MarshalAs(UnmanagedType.LPStr)> ByVal Text As String, ByVal FontNo As UInt32, ByVal Color As UInt32, _
                             ByVal EnterAnimation As UInt32, ByVal ExitAnimation As UInt32, ByVal EnterSpeed As UInt32, ByVal ExitSpeed As UInt32, _
                             ByVal EnterRepeat As UInt32, ByVal ExitRepeat As UInt32, _
                             ByVal StayTime As UInt32, ByVal Reserved As UInt32) As RET_CODE
@@ -122,7 +122,7 @@ Public Class Form1
     Public Declare Unicode Function QscLedSendTextEx Lib "QQSCaller.dll" (ByVal Hwnd As Int32, ByVal Address As UInt32, _
                             ByVal RegionNo As UInt32, _
                             ByVal RegionWidth As UInt32, ByVal RegionHeight As UInt32, _
-                            ByRef Text As String, ByRef FontName As String, ByVal FontSize As UInt32, _
+                            <MarshalAs(UnmanagedType.LPWStr)> ByVal Text As String, <MarshalAs(UnmanagedType.LPWStr)> ByVal FontName As String, ByVal FontSize As UInt32, _
                             ByVal Color As UInt32, _
                             ByVal EnterAnimation As UInt32, ByVal ExitAnimation As UInt32, _
                             ByVal EnterSpeed As UInt32, ByVal ExitSpeed As UInt32, _

@@ -90,6 +90,7 @@ namespace QQSCallerDemo
             {
                 btnStopScan.PerformClick();
             }
+            Properties.Settings.Default.SerialPort = cboSerialPort.Text; //Mono 的下拉列表选择时不触发 TextChanged，绑定收不到所选串口
             Properties.Settings.Default.Save(); //保存配置
         }
 
