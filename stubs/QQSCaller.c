@@ -25,7 +25,7 @@ enum { RET_SUCCESS, RET_ERROR_UNKNOW, RET_PARAM_WRONG, RET_SERIAL_PORT_INITED, R
 static int32_t open_hwnd, last_hwnd;
 static char events_name[4096]; /* the events file that events_read belongs to */
 static long events_read;        /* offset of the first unread request */
-static int scanned;      /* a QscScan came since the last QscGetState */
+static int scanned;             /* a QscScan came since the last QscGetState */
 static char last_scan[128];
 
 static void log_line(const char *format, ...)
