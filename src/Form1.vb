@@ -145,23 +145,23 @@ Public Class Form1
             For Each serialPort As String In key.GetValueNames
                 comboBox.Items.Add(key.GetValue(serialPort).ToString())
             Next
+            key.Close()
         End If
     End Sub
 
     Private Sub Form1_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
-        ' The scan loop writes text boxes from the worker thread. This setting stops WinForms from
-        ' throwing on those writes.
-        Control.CheckForIllegalCrossThreadCalls = False
-
         Call LoadSerialPort(cboSerialPort)
     End Sub
 
     Private Sub Form1_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         'Stop Bgworker
         If btnStopScan.Enabled = True Then
-            ' This only requests cancellation. RunWorkerCompleted later calls QscUnInit and resets
-            ' the buttons.
+            ' This only requests cancellation. The form waits until RunWorkerCompleted has called
+            ' QscUnInit and reset the buttons.
             btnStopScan.PerformClick()
+            Do While bgwScan.IsBusy
+                Application.DoEvents()
+            Loop
         End If
     End Sub
 
@@ -201,6 +201,14 @@ Public Class Form1
         bgwScan.CancelAsync()
     End Sub
 
+    ''' <summary>
+    ''' Reads a control, or shows a message box, for the scan worker on the thread that owns the
+    ''' form.
+    ''' </summary>
+    Private Function OnUIThread(Of T)(ByVal read As Func(Of T)) As T
+        Return Invoke(read)
+    End Function
+
     Private Sub bgwScan_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwScan.DoWork
         Dim retCode As RET_CODE
         Dim state As Byte
@@ -214,9 +222,10 @@ Public Class Form1
         Do
             ' The Decimal values are narrowed to UInt16. The address range 1–998 and waiting range
             ' 0–9999 both fit.
-            retCode = QscScan(Hwnd, nudAddress.Value, nudWaitingNum.Value, cbNeedLogin.Checked, cbLogged.Checked, cbPaused.Checked, 50, 0)
+            retCode = QscScan(Hwnd, OnUIThread(Function() nudAddress.Value), OnUIThread(Function() nudWaitingNum.Value), OnUIThread(Function() cbNeedLogin.Checked), _
+                              OnUIThread(Function() cbLogged.Checked), OnUIThread(Function() cbPaused.Checked), 50, 0)
             If retCode <> RET_CODE.RET_SUCCESS Then
-                MessageBox.Show(String.Format("Scan caller failed, ErrorCode: {0}", retCode))
+                OnUIThread(Function() MessageBox.Show(String.Format("Scan caller failed, ErrorCode: {0}", retCode)))
                 ' Leaving DoWork on any error still raises RunWorkerCompleted, so the handle is
                 ' released.
                 Exit Sub
@@ -235,47 +244,49 @@ Public Class Form1
 
             retCode = QscGetState(Hwnd, state, staffID, password, svcGroup, ticket, eval, newCounter, newBaggageCounter)
             If retCode <> RET_CODE.RET_SUCCESS Then
-                MessageBox.Show(String.Format("Get caller state failed, ErrorCode: {0}", retCode))
+                OnUIThread(Function() MessageBox.Show(String.Format("Get caller state failed, ErrorCode: {0}", retCode)))
                 Exit Sub
             End If
 
-            tbState.Text = state
+            Invoke(New MethodInvoker(Sub() tbState.Text = state))
 
             Select Case state
                 '未使用
                 Case 0
                     ' State 0 is idle and gets no reply, only the poll interval of 10–50 ms.
-                    Threading.Thread.Sleep(nudInterval.Value)
+                    Threading.Thread.Sleep(OnUIThread(Function() nudInterval.Value))
                 Case Else
                     '需要处理的状态
-                    '登录
-                    If state = &H3 Then
-                        ' Fields are refreshed only for their own state. Otherwise the boxes keep
-                        ' the last shown values.
-                        tbStaffID.Text = staffID.ToString
-                        tbPassword.Text = password.ToString
-                    End If
-                    '服务
-                    If state = &H7 Then
-                        tbSvcGroup.Text = svcGroup.ToString
-                    End If
-                    '非固定状态
-                    If ticket.ToString <> "" Then
-                        ' Shown for any state that carries a ticket. An empty ticket leaves the
-                        ' previous one on screen.
-                        tbOtherTicket.Text = ticket.ToString
-                    End If
-                    '满意度
-                    If state = &HD Then
-                        tbEvaluation.Text = eval.ToString
-                    End If
-                    '柜台设置
-                    If state = &H11 Then
-                        tbNewCounter.Text = newCounter.ToString
-                    End If
+                    Invoke(New MethodInvoker(Sub()
+                        '登录
+                        If state = &H3 Then
+                            ' Fields are refreshed only for their own state. Otherwise the boxes keep
+                            ' the last shown values.
+                            tbStaffID.Text = staffID.ToString
+                            tbPassword.Text = password.ToString
+                        End If
+                        '服务
+                        If state = &H7 Then
+                            tbSvcGroup.Text = svcGroup.ToString
+                        End If
+                        '非固定状态
+                        If ticket.ToString <> "" Then
+                            ' Shown for any state that carries a ticket. An empty ticket leaves the
+                            ' previous one on screen.
+                            tbOtherTicket.Text = ticket.ToString
+                        End If
+                        '满意度
+                        If state = &HD Then
+                            tbEvaluation.Text = eval.ToString
+                        End If
+                        '柜台设置
+                        If state = &H11 Then
+                            tbNewCounter.Text = newCounter.ToString
+                        End If
+                    End Sub))
 
                     '延迟
-                    Threading.Thread.Sleep(nudRespondDelay.Value)
+                    Threading.Thread.Sleep(OnUIThread(Function() nudRespondDelay.Value))
 
                     '回复请求
                     '若是登录，结果读取登录票根
@@ -283,23 +294,29 @@ Public Class Form1
                         ' The login reply carries the login ticket, waiting number and a star
                         ' value of 0–5.
                         Case &H3
-                            QscRespond(Hwnd, nudHandleResult.Value, tbLoginTicket.Text, nudLoginWaitNum.Value, nudLoginStar.Value, Nothing)
+                            retCode = QscRespond(Hwnd, OnUIThread(Function() nudHandleResult.Value), OnUIThread(Function() tbLoginTicket.Text), _
+                                                 OnUIThread(Function() nudLoginWaitNum.Value), OnUIThread(Function() nudLoginStar.Value), Nothing)
                         ' Covers both states 8 and 9 with the call ticket and call waiting number.
                         Case &H8 To &H9
-                            QscRespond(Hwnd, nudHandleResult.Value, tbCallTicket.Text, nudCallWaitingNum.Value, Nothing, Nothing)
+                            retCode = QscRespond(Hwnd, OnUIThread(Function() nudHandleResult.Value), OnUIThread(Function() tbCallTicket.Text), _
+                                                 OnUIThread(Function() nudCallWaitingNum.Value), Nothing, Nothing)
                         ' The evaluation reply sends only the star value.
                         Case &HD
-                            QscRespond(Hwnd, nudHandleResult.Value, Nothing, Nothing, nudOtherStar.Value, Nothing)
+                            retCode = QscRespond(Hwnd, OnUIThread(Function() nudHandleResult.Value), Nothing, Nothing, OnUIThread(Function() nudOtherStar.Value), Nothing)
                         ' Sends only the call waiting number.
                         Case &H12
-                            QscRespond(Hwnd, nudHandleResult.Value, Nothing, nudCallWaitingNum.Value, Nothing, Nothing)
+                            retCode = QscRespond(Hwnd, OnUIThread(Function() nudHandleResult.Value), Nothing, OnUIThread(Function() nudCallWaitingNum.Value), Nothing, Nothing)
                         ' Every other non-zero state gets a bare reply. nudHandleResult is 0 or 1,
                         ' which becomes False or True.
                         Case Else
-                            QscRespond(Hwnd, nudHandleResult.Value, Nothing, Nothing, Nothing, Nothing)
+                            retCode = QscRespond(Hwnd, OnUIThread(Function() nudHandleResult.Value), Nothing, Nothing, Nothing, Nothing)
                     End Select
+                    If retCode <> RET_CODE.RET_SUCCESS Then
+                        OnUIThread(Function() MessageBox.Show(String.Format("Respond caller failed, ErrorCode: {0}", retCode)))
+                        Exit Sub
+                    End If
 
-                    Threading.Thread.Sleep(nudInterval.Value)
+                    Threading.Thread.Sleep(OnUIThread(Function() nudInterval.Value))
             End Select
         Loop
     End Sub

@@ -19,6 +19,8 @@ Public MustInherit Class FormDriver
         Form = New QQSCallerDemo.Form1()
         Form.Show()
         SynchronizationContext.SetSynchronizationContext(runnerContext)
+        ' As under a debugger: a control used from a thread other than the form's throws.
+        Control.CheckForIllegalCrossThreadCalls = True
     End Sub
 
     ''' <summary>A control or component of the form, by the name the designer gave it.</summary>
