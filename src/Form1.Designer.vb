@@ -569,7 +569,7 @@ Partial Class Form1
         Me.tbLedText.BackColor = System.Drawing.SystemColors.Window
         Me.tbLedText.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
         Me.tbLedText.Location = New System.Drawing.Point(165, 28)
-        Me.tbLedText.MaxLength = 10
+        Me.tbLedText.MaxLength = 18
         Me.tbLedText.Name = "tbLedText"
         Me.tbLedText.Size = New System.Drawing.Size(155, 20)
         Me.tbLedText.TabIndex = 1

@@ -304,7 +304,7 @@ namespace QQSCallerDemo
             this.tbLedText.BackColor = System.Drawing.SystemColors.Window;
             this.tbLedText.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper;
             this.tbLedText.Location = new System.Drawing.Point(61, 22);
-            this.tbLedText.MaxLength = 10;
+            this.tbLedText.MaxLength = 18;
             this.tbLedText.Name = "tbLedText";
             this.tbLedText.Size = new System.Drawing.Size(155, 20);
             this.tbLedText.TabIndex = 0;

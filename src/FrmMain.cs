@@ -64,7 +64,6 @@ namespace QQSCallerDemo
         public FrmMain()
         {
             InitializeComponent();
-            Control.CheckForIllegalCrossThreadCalls = false; //解决 BackgroundWorker(跨线程) 访问主线程控件报错问题
             LoadSerialPort(cboSerialPort);
         }
 
@@ -81,6 +80,7 @@ namespace QQSCallerDemo
                     tname = subKet.GetValue(serialPort).ToString();
                     comboBox.Items.Add(tname); //添加下拉列表选项
                 }
+                subKet.Close();
             }
         }
 
@@ -89,6 +89,10 @@ namespace QQSCallerDemo
             if (btnStopScan.Enabled)
             {
                 btnStopScan.PerformClick();
+                while (bgwScan.IsBusy) //等扫描线程结束并 QscUnInit 后再关闭
+                {
+                    Application.DoEvents();
+                }
             }
             Properties.Settings.Default.SerialPort = cboSerialPort.Text; //Mono 的下拉列表选择时不触发 TextChanged，绑定收不到所选串口
             Properties.Settings.Default.Save(); //保存配置
@@ -126,14 +130,23 @@ namespace QQSCallerDemo
             bgwScan.CancelAsync();
         }
 
+        /// <summary>
+        /// 扫描线程在窗口所属的线程上读取控件或弹出消息框
+        /// </summary>
+        private T OnUiThread<T>(Func<T> read)
+        {
+            return (T)Invoke(read);
+        }
+
         private void bgwScan_DoWork(object sender, System.ComponentModel.DoWorkEventArgs e)
         {
             while (true)
             {
-                CALLER_RET_CODE ret = QscScan(Hwnd, (ushort)nudAddress.Value, (ushort)nudWaitingNum.Value, cbNeedLogin.Checked, cbLogged.Checked, cbPaused.Checked, 50, 0);
+                CALLER_RET_CODE ret = QscScan(Hwnd, OnUiThread(() => (ushort)nudAddress.Value), OnUiThread(() => (ushort)nudWaitingNum.Value), OnUiThread(() => cbNeedLogin.Checked),
+                                              OnUiThread(() => cbLogged.Checked), OnUiThread(() => cbPaused.Checked), 50, 0);
                 if (CALLER_RET_CODE.RET_SUCCESS != ret)
                 {
-                    MessageBox.Show(string.Format("Scan caller failed, ErrorCode: {0}", ret));
+                    OnUiThread(() => MessageBox.Show(string.Format("Scan caller failed, ErrorCode: {0}", ret)));
                     return;
                 }
 
@@ -154,82 +167,92 @@ namespace QQSCallerDemo
                 ret = QscGetState(Hwnd, out state, staffId, password, svcGroup, Ticket, out evalResult, out newCount, Reserved);
                 if (CALLER_RET_CODE.RET_SUCCESS != ret)
                 {
-                    MessageBox.Show(string.Format("Get caller state failed, ErrorCode: {0}", ret));
+                    OnUiThread(() => MessageBox.Show(string.Format("Get caller state failed, ErrorCode: {0}", ret)));
                     return;
                 }
 
-                tbState.Text = state.ToString();
+                Invoke((MethodInvoker)(() => tbState.Text = state.ToString()));
 
                 if (0 == state || 2 == state)    //0、2 无状态、就绪状态
                 {
-                    System.Threading.Thread.Sleep((int)nudInterval.Value);
+                    System.Threading.Thread.Sleep(OnUiThread(() => (int)nudInterval.Value));
                     continue;
                 }
 
-                if (3 == state)   //3 登录
+                Invoke((MethodInvoker)delegate
                 {
-                    tbStaffID.Text = staffId.ToString();
-                    tbPassword.Text = password.ToString();
-                }
+                    if (3 == state)   //3 登录
+                    {
+                        tbStaffID.Text = staffId.ToString();
+                        tbPassword.Text = password.ToString();
+                    }
 
-                if (7 == state)   //7 登录成功，装载
-                {
-                    tbSvcGroup.Text = svcGroup.ToString(); //业务组
-                }
+                    if (7 == state)   //7 登录成功，装载
+                    {
+                        tbSvcGroup.Text = svcGroup.ToString(); //业务组
+                    }
 
-                if ("" != Ticket.ToString())
-                {
-                    tbOtherTicket.Text = Ticket.ToString();
-                }
+                    if ("" != Ticket.ToString())
+                    {
+                        tbOtherTicket.Text = Ticket.ToString();
+                    }
                 
-                if (13 == state)   //13 输入评价
-                {
-                    tbEvaluation.Text = evalResult.ToString();
-                }
+                    if (13 == state)   //13 输入评价
+                    {
+                        tbEvaluation.Text = evalResult.ToString();
+                    }
                 
-                if (17 == state)   //17 未停止服务
-                {
-                    tbNewCounter.Text = newCount.ToString();
-                }
+                    if (17 == state)   //17 未停止服务
+                    {
+                        tbNewCounter.Text = newCount.ToString();
+                    }
+                });
 
-                System.Threading.Thread.Sleep((int)nudRespondDelay.Value); //模拟服务器响应延迟
+                System.Threading.Thread.Sleep(OnUiThread(() => (int)nudRespondDelay.Value)); //模拟服务器响应延迟
 
                 //回复调度机
                 switch (state)
                 {
                     case 3:
                         {
-                            ret = QscRespond(Hwnd, System.Convert.ToBoolean(nudHandleResult.Value), tbLoginTicket.Text, (ushort)nudLoginWaitNum.Value, (byte)nudLoginStar.Value, Reserved);
+                            ret = QscRespond(Hwnd, OnUiThread(() => System.Convert.ToBoolean(nudHandleResult.Value)), OnUiThread(() => tbLoginTicket.Text),
+                                             OnUiThread(() => (ushort)nudLoginWaitNum.Value), OnUiThread(() => (byte)nudLoginStar.Value), Reserved);
                             break;
                         }
 
                     case 8:
                     case 9:
                         {
-                            ret = QscRespond(Hwnd, System.Convert.ToBoolean(nudHandleResult.Value), tbCallTicket.Text, (ushort)nudCallWaitingNum.Value, 0, Reserved);
+                            ret = QscRespond(Hwnd, OnUiThread(() => System.Convert.ToBoolean(nudHandleResult.Value)), OnUiThread(() => tbCallTicket.Text),
+                                             OnUiThread(() => (ushort)nudCallWaitingNum.Value), 0, Reserved);
                             break;
                         }
 
                     case 13:
                         {
-                            ret = QscRespond(Hwnd, System.Convert.ToBoolean(nudHandleResult.Value), null, 0, (byte)nudOtherStar.Value, Reserved);
+                            ret = QscRespond(Hwnd, OnUiThread(() => System.Convert.ToBoolean(nudHandleResult.Value)), null, 0, OnUiThread(() => (byte)nudOtherStar.Value), Reserved);
                             break;
                         }
 
                     case 18:
                         {
-                            ret = QscRespond(Hwnd, System.Convert.ToBoolean(nudHandleResult.Value), null, (ushort)nudCallWaitingNum.Value, 0, Reserved);
+                            ret = QscRespond(Hwnd, OnUiThread(() => System.Convert.ToBoolean(nudHandleResult.Value)), null, OnUiThread(() => (ushort)nudCallWaitingNum.Value), 0, Reserved);
                             break;
                         }
 
                     default:
                         {
-                            ret = QscRespond(Hwnd, System.Convert.ToBoolean(nudHandleResult.Value), null, 0, 0, Reserved);
+                            ret = QscRespond(Hwnd, OnUiThread(() => System.Convert.ToBoolean(nudHandleResult.Value)), null, 0, 0, Reserved);
                             break;
                         }
                 }
+                if (CALLER_RET_CODE.RET_SUCCESS != ret)
+                {
+                    OnUiThread(() => MessageBox.Show(string.Format("Respond caller failed, ErrorCode: {0}", ret)));
+                    return;
+                }
 
-                System.Threading.Thread.Sleep((int)nudInterval.Value); //扫描间隔
+                System.Threading.Thread.Sleep(OnUiThread(() => (int)nudInterval.Value)); //扫描间隔
             }
         }
 

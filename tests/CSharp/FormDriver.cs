@@ -27,6 +27,8 @@ namespace QQSCallerDemo.Tests
             Environment.SetEnvironmentVariable("QQSCALLER_LOG", log);
             Settings.Reset();
             Form = Open();
+            // As under a debugger: a control used from a thread other than the form's throws.
+            Control.CheckForIllegalCrossThreadCalls = true;
         }
 
         /// <summary>The program's saved settings, which every form binds to.</summary>
