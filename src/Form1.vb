@@ -142,8 +142,8 @@ Public Class Form1
         ' empty.
         Dim key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Hardware\\DeviceMap\\SerialComm")
         If key IsNot Nothing Then
-            For Each serialPort As String In key.GetValueNames
-                comboBox.Items.Add(key.GetValue(serialPort).ToString())
+            For Each valueName As String In key.GetValueNames
+                comboBox.Items.Add(key.GetValue(valueName).ToString())
             Next
             key.Close()
         End If

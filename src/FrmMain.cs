@@ -70,17 +70,14 @@ namespace QQSCallerDemo
         public static void LoadSerialPort(ComboBox comboBox)
         {
             comboBox.Items.Clear(); //清空下拉列表
-            RegistryKey subKet = Registry.LocalMachine.OpenSubKey("Hardware\\DeviceMap\\SerialComm");
-            if (null != subKet)
+            RegistryKey subKey = Registry.LocalMachine.OpenSubKey("Hardware\\DeviceMap\\SerialComm");
+            if (null != subKey)
             {
-                string[] serialPorts = subKet.GetValueNames();
-                string tname = "";
-                foreach (string serialPort in serialPorts)
+                foreach (string valueName in subKey.GetValueNames())
                 {
-                    tname = subKet.GetValue(serialPort).ToString();
-                    comboBox.Items.Add(tname); //添加下拉列表选项
+                    comboBox.Items.Add(subKey.GetValue(valueName).ToString()); //添加下拉列表选项
                 }
-                subKet.Close();
+                subKey.Close();
             }
         }
 
