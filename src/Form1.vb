@@ -218,7 +218,7 @@ Public Class Form1
         Dim ticket As StringBuilder
         Dim eval As Byte
         Dim newCounter As UInt16
-        Dim newBaggageCounter As UInt32
+        Dim reserved As UInt32
         Do
             ' The Decimal values are narrowed to UInt16. The address range 1–998 and waiting range
             ' 0–9999 both fit.
@@ -242,7 +242,7 @@ Public Class Form1
             svcGroup = New StringBuilder(16)
             ticket = New StringBuilder(16)
 
-            retCode = QscGetState(Hwnd, state, staffID, password, svcGroup, ticket, eval, newCounter, newBaggageCounter)
+            retCode = QscGetState(Hwnd, state, staffID, password, svcGroup, ticket, eval, newCounter, reserved)
             If retCode <> RET_CODE.RET_SUCCESS Then
                 OnUIThread(Function() MessageBox.Show(String.Format("Get caller state failed, ErrorCode: {0}", retCode)))
                 Exit Sub

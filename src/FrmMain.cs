@@ -158,10 +158,10 @@ namespace QQSCallerDemo
                 StringBuilder svcGroup = new StringBuilder(16);
                 StringBuilder Ticket = new StringBuilder(16);
                 byte evalResult;
-                ushort newCount;
+                ushort newCounter;
                 UInt32 Reserved = 0;
 
-                ret = QscGetState(Hwnd, out state, staffId, password, svcGroup, Ticket, out evalResult, out newCount, Reserved);
+                ret = QscGetState(Hwnd, out state, staffId, password, svcGroup, Ticket, out evalResult, out newCounter, Reserved);
                 if (CALLER_RET_CODE.RET_SUCCESS != ret)
                 {
                     OnUiThread(() => MessageBox.Show(string.Format("Get caller state failed, ErrorCode: {0}", ret)));
@@ -201,7 +201,7 @@ namespace QQSCallerDemo
                 
                     if (17 == state)   //17 未停止服务
                     {
-                        tbNewCounter.Text = newCount.ToString();
+                        tbNewCounter.Text = newCounter.ToString();
                     }
                 });
 
