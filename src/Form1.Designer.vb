@@ -61,7 +61,7 @@ Partial Class Form1
         Me.nudAddress = New System.Windows.Forms.NumericUpDown()
         Me.lblHandleResult = New System.Windows.Forms.Label()
         Me.tbLcdShow = New System.Windows.Forms.TextBox()
-        Me.tbSendToLed = New System.Windows.Forms.Button()
+        Me.btnSendToLed = New System.Windows.Forms.Button()
         Me.lblLcdShow = New System.Windows.Forms.Label()
         Me.gbOther = New System.Windows.Forms.GroupBox()
         Me.nudOtherStar = New System.Windows.Forms.NumericUpDown()
@@ -457,14 +457,14 @@ Partial Class Form1
         Me.tbLcdShow.TabIndex = 0
         Me.tbLcdShow.Text = "LCD TEST"
         '
-        'tbSendToLed
+        'btnSendToLed
         '
-        Me.tbSendToLed.Location = New System.Drawing.Point(433, 27)
-        Me.tbSendToLed.Name = "tbSendToLed"
-        Me.tbSendToLed.Size = New System.Drawing.Size(75, 23)
-        Me.tbSendToLed.TabIndex = 3
-        Me.tbSendToLed.Text = "Send"
-        Me.tbSendToLed.UseVisualStyleBackColor = True
+        Me.btnSendToLed.Location = New System.Drawing.Point(433, 27)
+        Me.btnSendToLed.Name = "btnSendToLed"
+        Me.btnSendToLed.Size = New System.Drawing.Size(75, 23)
+        Me.btnSendToLed.TabIndex = 3
+        Me.btnSendToLed.Text = "Send"
+        Me.btnSendToLed.UseVisualStyleBackColor = True
         '
         'lblLcdShow
         '
@@ -647,7 +647,7 @@ Partial Class Form1
         '
         'gbLedShow
         '
-        Me.gbLedShow.Controls.Add(Me.tbSendToLed)
+        Me.gbLedShow.Controls.Add(Me.btnSendToLed)
         Me.gbLedShow.Controls.Add(Me.tbLedText)
         Me.gbLedShow.Controls.Add(Me.lblLedText)
         Me.gbLedShow.Controls.Add(Me.nudLedAddress)
@@ -807,7 +807,7 @@ Partial Class Form1
     Private WithEvents nudAddress As System.Windows.Forms.NumericUpDown
     Private WithEvents gbActions As System.Windows.Forms.GroupBox
     Private WithEvents gbLedShow As System.Windows.Forms.GroupBox
-    Private WithEvents tbSendToLed As System.Windows.Forms.Button
+    Private WithEvents btnSendToLed As System.Windows.Forms.Button
     Private WithEvents tbLedText As System.Windows.Forms.TextBox
     Private WithEvents lblLedText As System.Windows.Forms.Label
     Private WithEvents nudLedAddress As System.Windows.Forms.NumericUpDown

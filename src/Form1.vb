@@ -344,7 +344,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub tbSendToLed_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tbSendToLed.Click
+    Private Sub btnSendToLed_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSendToLed.Click
         Dim retCode As RET_CODE = RET_CODE.RET_SUCCESS
 
         ' With the font library, font number 1 from the configuration file is used. Otherwise the

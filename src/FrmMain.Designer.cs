@@ -42,7 +42,7 @@ namespace QQSCallerDemo
             this.cboVoiceType = new System.Windows.Forms.ComboBox();
             this.lblVoiceType = new System.Windows.Forms.Label();
             this.gbLedShow = new System.Windows.Forms.GroupBox();
-            this.tbSendToLed = new System.Windows.Forms.Button();
+            this.btnSendToLed = new System.Windows.Forms.Button();
             this.tbLedText = new System.Windows.Forms.TextBox();
             this.lblLedText = new System.Windows.Forms.Label();
             this.cbUseFontLib = new System.Windows.Forms.CheckBox();
@@ -278,7 +278,7 @@ namespace QQSCallerDemo
             // 
             // gbLedShow
             // 
-            this.gbLedShow.Controls.Add(this.tbSendToLed);
+            this.gbLedShow.Controls.Add(this.btnSendToLed);
             this.gbLedShow.Controls.Add(this.tbLedText);
             this.gbLedShow.Controls.Add(this.lblLedText);
             this.gbLedShow.Controls.Add(this.cbUseFontLib);
@@ -289,15 +289,15 @@ namespace QQSCallerDemo
             this.gbLedShow.TabStop = false;
             this.gbLedShow.Text = "Send Text To LED Display";
             // 
-            // tbSendToLed
+            // btnSendToLed
             // 
-            this.tbSendToLed.Location = new System.Drawing.Point(433, 21);
-            this.tbSendToLed.Name = "tbSendToLed";
-            this.tbSendToLed.Size = new System.Drawing.Size(75, 23);
-            this.tbSendToLed.TabIndex = 2;
-            this.tbSendToLed.Text = "Send";
-            this.tbSendToLed.UseVisualStyleBackColor = true;
-            this.tbSendToLed.Click += new System.EventHandler(this.tbSendToLed_Click);
+            this.btnSendToLed.Location = new System.Drawing.Point(433, 21);
+            this.btnSendToLed.Name = "btnSendToLed";
+            this.btnSendToLed.Size = new System.Drawing.Size(75, 23);
+            this.btnSendToLed.TabIndex = 2;
+            this.btnSendToLed.Text = "Send";
+            this.btnSendToLed.UseVisualStyleBackColor = true;
+            this.btnSendToLed.Click += new System.EventHandler(this.btnSendToLed_Click);
             // 
             // tbLedText
             // 
@@ -1037,7 +1037,7 @@ namespace QQSCallerDemo
         private System.Windows.Forms.GroupBox gbLedShow;
         private System.Windows.Forms.TextBox tbLedText;
         private System.Windows.Forms.Label lblLedText;
-        private System.Windows.Forms.Button tbSendToLed;
+        private System.Windows.Forms.Button btnSendToLed;
         private System.Windows.Forms.CheckBox cbUseFontLib;
         private System.Windows.Forms.Label lblRespondDelayMs;
         private System.Windows.Forms.NumericUpDown nudRespondDelay;

@@ -276,7 +276,7 @@ namespace QQSCallerDemo
             }
         }
 
-        private void tbSendToLed_Click(object sender, EventArgs e)
+        private void btnSendToLed_Click(object sender, EventArgs e)
         {
             CALLER_RET_CODE ret = CALLER_RET_CODE.RET_SUCCESS;
 

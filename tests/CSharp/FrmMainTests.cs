@@ -130,11 +130,11 @@ namespace QQSCallerDemo.Tests
         {
             StartScan();
             Get<TextBox>("tbLedText").Text = "A001";
-            Click("tbSendToLed");
+            Click("btnSendToLed");
             Assert.Equal("led address=1 region=0 size=64x16 font=宋体 12 color=0 text=A001", Log.Last());
 
             Get<CheckBox>("cbUseFontLib").Checked = true;
-            Click("tbSendToLed");
+            Click("btnSendToLed");
             Assert.Equal("led address=1 region=0 font=1 color=0 text=A001", Log.Last());
         }
 

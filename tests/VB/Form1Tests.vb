@@ -112,11 +112,11 @@ Public Class Form1Tests
         StartScan()
         [Get](Of NumericUpDown)("nudLedAddress").Value = 9
         [Get](Of TextBox)("tbLedText").Text = "A001"
-        Click("tbSendToLed")
+        Click("btnSendToLed")
         Assert.Equal("led address=9 region=0 size=128x16 font=宋体 12 color=0 text=A001", Log.Last())
 
         [Get](Of CheckBox)("cbUseFontLib").Checked = True
-        Click("tbSendToLed")
+        Click("btnSendToLed")
         Assert.Equal("led address=9 region=0 font=1 color=0 text=A001", Log.Last())
     End Sub
 
